@@ -1,6 +1,6 @@
 Imports SolidEdgeAssembly
 Imports SolidEdgeFramework
-Imports SEHelper
+Imports BRINENO.Common.SEHelper
 
 ''' <summary>
 ''' Durchsucht eine Baugruppe (Assembly) nach Occurrences und filtert anhand bestimmter Parameter.
