@@ -1,5 +1,5 @@
 Imports System.Runtime
-Imports System.Runtime.InteropServices
+Imports COMException = System.Runtime.InteropServices.COMException
 ''' <summary>
 ''' Copies styles, units, view settings and visibility settings from an assembly template (source)
 ''' into one part, sheet-metal or assembly document (destination). Each step runs only when its

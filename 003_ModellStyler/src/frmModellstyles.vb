@@ -1,4 +1,3 @@
-Imports System.Runtime.InteropServices
 
 Imports SolidEdgeFramework
 Imports SolidEdgeAssembly
@@ -167,7 +166,7 @@ Public Class frmModellStyles
         stylefile = stylefile.CopyTo(IO.Path.GetTempFileName(), True)
         ' BindToMoniker opens the copied file through the application registered for it, giving
         ' the source document that every update reads from.
-        source = Runtime.InteropServices.Marshal.BindToMoniker(stylefile.FullName)
+        source = Marshal.BindToMoniker(stylefile.FullName)
 
         other = My.Settings.DimensionStyles Or My.Settings.LinearStyles Or _
             My.Settings.HatchPatternStyles Or My.Settings.FillStyles
@@ -380,7 +379,7 @@ Public Class frmModellStyles
         opti.ShowDialog()
     End Sub
 
-    Private Sub lstDokumente_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub lstDokumente_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles customListView.DragEnter
 
         ''' ----------------------------------------------------------------------------------------
         '''  <summary>

@@ -22,7 +22,7 @@ Public Class frmOptionen
         objFile = objFile.CopyTo(System.IO.Path.GetTempFileName, True)
         ' BindToMoniker opens the copy through the application registered for the file type and
         ' returns its document object.
-        objAsm = System.Runtime.InteropServices.Marshal.BindToMoniker(objFile.FullName)
+        objAsm = Marshal.BindToMoniker(objFile.FullName)
 
         For Each objVS In objAsm.ViewStyles
             colVS.Add(objVS.StyleName)
@@ -132,22 +132,22 @@ Public Class frmOptionen
         ' objVS, objFS and objDS hold only the last item from their loops, or Nothing if that
         ' collection was empty.
         If Not objAsm Is Nothing Then
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(objAsm)
+            Marshal.ReleaseComObject(objAsm)
             objAsm = Nothing
         End If
 
         If Not objVS Is Nothing Then
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(objVS)
+            Marshal.ReleaseComObject(objVS)
             objVS = Nothing
         End If
 
         If Not objFS Is Nothing Then
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(objFS)
+            Marshal.ReleaseComObject(objFS)
             objFS = Nothing
         End If
 
         If Not objDS Is Nothing Then
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(objDS)
+            Marshal.ReleaseComObject(objDS)
             objDS = Nothing
         End If
 

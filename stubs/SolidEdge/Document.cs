@@ -2,7 +2,7 @@
  * Stand-in for the CAD program (no COM, no CAD program here): its documents. A document is a file
  * in the stand-in's own plain text format, one record a line, "Kind: field | field | key=value",
  * '#' starts a comment:
- *   Type: Assembly | Part | SheetMetal | SyncPart | SyncSheetMetal | SyncAssembly
+ *   Type: Assembly | Part | SheetMetal | SyncPart | SyncSheetMetal | SyncAssembly | Draft
  *   Weldment: True
  *   FaceStyle / FillStyle / HatchPatternStyle / LinearStyle / DimensionStyle: name | key=value ...
  *   ViewStyle: name | key=value ... | Light=r g b h v (repeated, angles in radians)
@@ -28,6 +28,7 @@ namespace SolidEdgeFramework
     public enum DocumentTypeConstants
     {
         igPartDocument = 1,
+        igDraftDocument = 2,
         igAssemblyDocument = 3,
         igSheetMetalDocument = 4,
         igSyncPartDocument = 8,
@@ -64,10 +65,11 @@ namespace SolidEdgeFramework
         internal readonly List<string[]> properties = new List<string[]>();
         internal readonly SortedDictionary<int, string> globals = new SortedDictionary<int, string>();
 
-        static readonly string[] typeNames = { "Part", "Assembly", "SheetMetal", "SyncPart", "SyncSheetMetal", "SyncAssembly" };
+        static readonly string[] typeNames = { "Part", "Assembly", "SheetMetal", "SyncPart", "SyncSheetMetal", "SyncAssembly", "Draft" };
         static readonly DocumentTypeConstants[] types = {
             DocumentTypeConstants.igPartDocument, DocumentTypeConstants.igAssemblyDocument, DocumentTypeConstants.igSheetMetalDocument,
-            DocumentTypeConstants.igSyncPartDocument, DocumentTypeConstants.igSyncSheetMetalDocument, DocumentTypeConstants.igSyncAssemblyDocument };
+            DocumentTypeConstants.igSyncPartDocument, DocumentTypeConstants.igSyncSheetMetalDocument, DocumentTypeConstants.igSyncAssemblyDocument,
+            DocumentTypeConstants.igDraftDocument };
 
         internal SolidEdgeDocument()
         {
