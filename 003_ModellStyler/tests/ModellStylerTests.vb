@@ -101,6 +101,7 @@ Public Class ModellStylerTests
     Public Sub Vorlagenwahl_fragt_bis_eine_Datei_gewaehlt_ist_und_oeffnet_die_Optionen()
         Dim ordner As String = Kopie()
         Dim vorlage As String = MySettings.Default.Vorlage
+        MySettings.Default.Vorlage = IO.Path.Combine(ordner, "Baugruppe.asm")
         Dim optionenGeoeffnet As Boolean = False
         Aktiv(Nothing)
         Using frm As New frmModellStyles

@@ -53,12 +53,16 @@ Namespace My
             End Get
             Set(ByVal value As String)
                 Me("Vorlage") = value
+                RaiseEvent VorlageChanged(Me, Global.System.EventArgs.Empty)
             End Set
         End Property
 
+        'Die Bindung von txtVorlage folgt unter Mono nur diesem Ereignis, nicht PropertyChanged.
+        Public Event VorlageChanged As Global.System.EventHandler
+
         <Global.System.Configuration.UserScopedSettingAttribute(), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
-         Global.System.Configuration.DefaultSettingValueAttribute("de")> _
+         Global.System.Configuration.DefaultSettingValueAttribute("en")> _
         Public Property Language() As String
             Get
                 Return CType(Me("Language"), String)
