@@ -98,7 +98,7 @@ namespace SolidEdgeFramework
             foreach (var l in lines)
             {
                 var f = l.Fields;
-                var keys = f.Skip(1).Where(x => x.Contains("=")).Select(x => x.Split(new[] { '=' }, 2)).ToList();
+                var keys = f.Skip(l.Kind == "View" ? 0 : 1).Where(x => x.Contains("=")).Select(x => x.Split(new[] { '=' }, 2)).ToList();
                 string Key(string k, string d) => keys.Where(x => x[0] == k).Select(x => x[1]).DefaultIfEmpty(d).Last();
                 switch (l.Kind)
                 {
