@@ -22,6 +22,14 @@ Module Beispiele
             .DimensionStylesDelete = True
             .DimensionStyleSet = True
             .HideRefPlanes = True
+            .HideCoordinateSystems = True
+            .PPOnSave = True
+            .FillStyles = True
+            .FillStyleDelete = True
+            .HatchPatternStyles = True
+            .HatchPatternStyleDelete = True
+            .LinearStyles = True
+            .LinearStyleDelete = True
             .UnlockReadOnly = False
             .SubAssemblies = True
             .Frames = False

@@ -48,6 +48,12 @@ Public Class ModellStylerTests
         Assert.Contains("ActiveDimensionStyle: BRINENO ISO", text)
         Assert.Contains("Unit: 1 | 59 | 3", text)
         Assert.Contains("RefPlane: Top | Visible=False", text)
+        Assert.Contains("CoordinateSystem: Base | Visible=False", text)
+        Assert.Contains("FillStyle: BRINENO Füllung", text)
+        Assert.Contains("HatchPatternStyle: BRINENO Schraffur", text)
+        Assert.Contains("LinearStyle: BRINENO Linie", text)
+        Assert.DoesNotContain("LinearStyle: Normal", text)
+        Assert.Contains(If(datei = "Teil.par", "Global: 8 | True", "Global: 21 | True"), text)
         Assert.Equal("BRINENO ISO", doc.Application.GlobalParameters(CType(118, SolidEdgeFramework.ApplicationGlobalConstants)))
     End Sub
 
