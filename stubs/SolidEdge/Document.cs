@@ -145,7 +145,7 @@ namespace SolidEdgeFramework
         }
 
         static string Styles(string kind, IEnumerable<SolidEdgeStandIn.Style> styles) =>
-            string.Concat(styles.Select(s => kind + ": " + string.Join(" | ", new[] { s.name }.Concat(s.settings.Select(kv => kv.Key + "=" + kv.Value))) + Environment.NewLine));
+            string.Concat(styles.Select(s => kind + ": " + string.Join(" | ", s.Fields()) + Environment.NewLine));
 
         /// <summary>Writes the model to the file, as it stands.</summary>
         internal void Write(string file)
@@ -154,9 +154,7 @@ namespace SolidEdgeFramework
             t.AppendLine("Type: " + typeNames[Array.IndexOf(types, type)]);
             if (weldment) t.AppendLine("Weldment: True");
             t.Append(Styles("FaceStyle", faceStyles.list));
-            foreach (var v in viewStyles.list)
-                t.AppendLine("ViewStyle: " + string.Join(" | ", new[] { v.name }.Concat(v.settings.Select(kv => kv.Key + "=" + kv.Value))
-                    .Concat(v.lights.Select(l => "Light=" + string.Join(" ", l.Select(x => x.ToString("R", CultureInfo.InvariantCulture)))))));
+            t.Append(Styles("ViewStyle", viewStyles.list));
             t.Append(Styles("DimensionStyle", dimensionStyles.list));
             t.Append(Styles("FillStyle", fillStyles.list));
             t.Append(Styles("HatchPatternStyle", hatchPatternStyles.list));
@@ -335,7 +333,7 @@ namespace SolidEdgeAssembly
         /// <summary>Loads every component that is not suppressed.</summary>
         public void ActivateAll()
         {
-            foreach (var o in occurrences.Where(o => !o.suppressed && File.Exists(o.OccurrenceFileName))) o.OccurrenceDocument.GetType();
+            foreach (var o in occurrences.Where(o => !o.suppressed && File.Exists(o.OccurrenceFileName))) _ = o.OccurrenceDocument;
         }
     }
 

@@ -31,6 +31,9 @@ namespace SolidEdgeStandIn
             foreach (var kv in source.settings) settings[kv.Key] = kv.Value;
         }
 
+        /// <summary>The style's fields in a document file: its name, then key=value settings.</summary>
+        internal virtual IEnumerable<string> Fields() => new[] { name }.Concat(settings.Select(kv => kv.Key + "=" + kv.Value));
+
         internal void Remove()
         {
             if (document.StyleInUse(this))
@@ -79,8 +82,7 @@ namespace SolidEdgeStandIn
             foreach (var s in source.list) Import(s, overwrite);
         }
 
-        internal void RemoveByName(string name) =>
-            (Find(name) ?? throw new COMException("No style " + name + ".", unchecked((int)0x8002000B))).Remove();
+        internal void RemoveByName(string name) => Item(name).Remove();
     }
 }
 
@@ -182,6 +184,9 @@ namespace SolidEdgeFramework
 
         float[] Light(int index) => index >= 0 && index < lights.Count ? lights[index]
             : throw new COMException("No light " + index + ".", unchecked((int)0x8002000B));
+
+        internal override IEnumerable<string> Fields() =>
+            base.Fields().Concat(lights.Select(l => "Light=" + string.Join(" ", l.Select(x => x.ToString("R", CultureInfo.InvariantCulture)))));
 
         internal override void CopyFrom(SolidEdgeStandIn.Style source)
         {
