@@ -9,11 +9,11 @@ Imports BRINENO.Common.SEHelper
 Public Class CASMWalker
 
     ''' <summary>
-    ''' Shared lists outlive every instance and call and are never cleared: sub-walkers add to them,
-    ''' repeated calls return earlier entries, and files already listed are skipped.
+    ''' Each walker has its own lists; sub-walkers are handed the lists of the walker that starts
+    ''' them, so a file listed anywhere in one walk is skipped everywhere in it.
     ''' </summary>
-    Private Shared listFiles As New List(Of String)
-    Private Shared listOccs As New List(Of Occurrence)
+    Private listFiles As New List(Of String)
+    Private listOccs As New List(Of Occurrence)
 
     ''' <summary>
     ''' Gibt an, unter welchem Namen eine Normteiledatei eines Unternehmens gefunden werden kann.
@@ -172,6 +172,8 @@ Public Class CASMWalker
                 submaster.SearchStandardParts = _returnStandardparts
                 submaster.UnlockReadOnlyFiles = _unlockReadOnly
                 submaster.MakeStatusAvailable = _makeStatusAvailable
+                submaster.listFiles = listFiles
+                submaster.listOccs = listOccs
                 submaster.UniqueOccList()
             End If
             'Lese-/Schreibzugriff auf Datei prüfen
@@ -186,7 +188,7 @@ Public Class CASMWalker
             listFiles.Add(CType(occ, Occurrence).OccurrenceFileName)
             listOccs.Add(CType(occ, Occurrence))
         Next occ
-        ' Returns the shared list itself, so later calls change a list the caller already holds.
+        ' Returns the walker's own list, so a later call on the same walker changes a list the caller already holds.
         Return listOccs
     End Function
 

@@ -29,14 +29,13 @@ Public Class EnumHelper
     'Parse Enum from Description
     Public Shared Function ParseEnumDescrition(ByVal EnumConstant As Type, ByVal Description As String) As [Enum]
         Dim curEnum As [Enum] = Nothing
-        ' When no description matches, the loop variable keeps the last enum value, and that is
-        ' returned rather than Nothing.
+        ' When no description matches, Nothing is returned.
         For Each curEnum In [Enum].GetValues(EnumConstant)
             If GetEnumDescription(curEnum) = Description Then
                 Return curEnum
             End If
         Next
-        Return curEnum
+        Return Nothing
     End Function
 
 End Class

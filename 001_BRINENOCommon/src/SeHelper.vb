@@ -22,7 +22,7 @@ Public Class SEHelper
                             objSeDoc.ReadOnly = False
                             objSeDoc.Save()
                             Return True
-                        Catch ex As ApplicationException
+                        Catch ex As Exception
                             Return False
                         End Try
                     Else
@@ -62,11 +62,11 @@ Public Class SEHelper
         ''' <summary>
         ''' Works on the file's property streams directly, with no open SolidEdgeDocument. Both
         ''' status properties are written and each is saved in turn. Any exception makes the method
-        ''' return False.
+        ''' return False; the property sets are closed either way.
         ''' </summary>
         Public Shared Function ResetSEFileStatusToAvailable(ByVal oFilename As String) As Boolean
+            Dim odoc As New SolidEdgeFileProperties.PropertySets
             Try
-                Dim odoc As New SolidEdgeFileProperties.PropertySets
                 odoc.Open(oFilename)
                 Dim odocextiveprops As SolidEdgeFileProperties.Properties
                 Dim odocsummaryprops As SolidEdgeFileProperties.Properties
@@ -80,10 +80,11 @@ Public Class SEHelper
                 oProp = odocsummaryprops.PropertyByID(19)
                 oProp.Value = SolidEdgeConstants.DocumentStatus.igStatusAvailable
                 odoc.Save()
-                odoc.Close()
                 Return True
             Catch exx As Exception
                 Return False
+            Finally
+                odoc.Close()
             End Try
 
         End Function
@@ -120,9 +121,8 @@ Public Class SEHelper
         'This function to activate the SE Debug registry key that forces SE to recognize Windows File locking
         Public Shared Sub sbDebugRegKeyOn(ByRef objSEApplication As SolidEdgeFramework.Application)
             Dim strVersionKey As String = "Version " & objSEApplication.Version.ToString.Split("."c)(0)
-            ' OpenSubKey returns Nothing if the Debug key does not exist, so the key must already
-            ' exist before this is called. It is opened writable so the value can be set.
-            Dim SEDebugKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Unigraphics Solutions\Solid Edge\" & strVersionKey & "\Debug", True)
+            ' CreateSubKey opens the Debug key writable, and creates it first if it does not exist.
+            Dim SEDebugKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.CreateSubKey("Software\Unigraphics Solutions\Solid Edge\" & strVersionKey & "\Debug")
             SEDebugKey.SetValue("DocMgmt_OverrideStatusCheckForFileAccess", 1, Microsoft.Win32.RegistryValueKind.DWord)
             SEDebugKey.Close()
         End Sub
@@ -141,11 +141,11 @@ Public Class SEHelper
         Public Shared Function fnPropEmpty(ByRef objSeDoc As SolidEdgeFramework.SolidEdgeDocument, ByVal strPropertySet As String, ByVal strProp As String) As Boolean
             Dim objPropertySets As SolidEdgeFramework.PropertySets = objSeDoc.Properties
             Dim objProperties As SolidEdgeFramework.Properties = objPropertySets.Item(strPropertySet)
-            Dim objProperty As SolidEdgeFramework.Property = objProperties.Item(strProp)
-            ' Only the Value read is guarded. A failing property set or property lookup above goes
-            ' up to the caller.
+            ' The property lookup and the Value read are guarded. A failing property set lookup
+            ' above goes up to the caller.
             Try
-                If objProperty.Value Is String.Empty Then
+                Dim objProperty As SolidEdgeFramework.Property = objProperties.Item(strProp)
+                If CStr(objProperty.Value) = String.Empty Then
                     Return True
                 Else
                     Return False
@@ -169,8 +169,8 @@ Public Class SEHelper
         Public Shared Function fnPropRead(ByRef objSeDoc As SolidEdgeFramework.SolidEdgeDocument, ByVal strPropertySet As String, ByVal strProp As String) As String
             Dim objPropertySets As SolidEdgeFramework.PropertySets = objSeDoc.Properties
             Dim objProperties As SolidEdgeFramework.Properties = objPropertySets.Item(strPropertySet)
-            Dim objProperty As SolidEdgeFramework.Property = objProperties.Item(strProp)
             Try
+                Dim objProperty As SolidEdgeFramework.Property = objProperties.Item(strProp)
                 Return objProperty.Value.ToString
             Catch ex As System.Runtime.InteropServices.COMException
                 ' A missing Custom property is added and read as "". Any other COM error, or a
@@ -207,7 +207,7 @@ Public Class SEHelper
             objProperty = objProperties.PropertyByID(intPropID)
             ' There is no exception handling here, unlike fnPropEmpty. Lookup or read errors go up
             ' to the caller.
-            If objProperty.Value Is String.Empty Then
+            If CStr(objProperty.Value) = String.Empty Then
                 Return True
             Else
                 Return False

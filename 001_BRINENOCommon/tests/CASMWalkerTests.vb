@@ -1,7 +1,7 @@
 Public Class CASMWalkerTests
 
     ''' <summary>
-    ''' Die Listen des Walkers sind Shared und werden nie geleert, darum gibt es hier nur einen Lauf.
+    ''' Ein zweiter Walker im selben Prozess liefert nur die Teile seiner eigenen Baugruppe.
     ''' </summary>
     <Fact>
     Public Sub UniqueOccList_filtert_und_liefert_jedes_Teil_einmal()
@@ -18,6 +18,8 @@ Public Class CASMWalkerTests
         Dim namen As List(Of String) = walker.UniqueOccList().Select(Function(o) IO.Path.GetFileName(o.OccurrenceFileName)).ToList()
 
         Assert.Equal({"Teil.par", "Blech.psm", "Unterbaugruppe.asm"}, namen)
+        Dim unter As New CASMWalker(Oeffnen(IO.Path.Combine(ordner, "Unterbaugruppe.asm")))
+        Assert.Equal({"Blech.psm"}, unter.UniqueOccList().Select(Function(o) IO.Path.GetFileName(o.OccurrenceFileName)))
     End Sub
 
 End Class

@@ -50,7 +50,7 @@ Public Class DokumentnummerTests
         Assert.Equal({"APA", "BRINENO", "Brireren", "R&P"}, CZN.FormatlisteDefinierte())
         Assert.Equal("-nicht definiert-", CZN.FormatlisteKomplett()(0))
         Assert.Equal(CZN.Format.RP, EnumHelper.ParseEnumDescrition(GetType(CZN.Format), "R&P"))
-        Assert.Equal(CZN.Format.APA, EnumHelper.ParseEnumDescrition(GetType(CZN.Format), "gibt es nicht"))
+        Assert.Null(EnumHelper.ParseEnumDescrition(GetType(CZN.Format), "gibt es nicht"))
     End Sub
 
 End Class

@@ -45,7 +45,11 @@ Public Class SEHelperTests
 
     <Fact>
     Public Sub Eigenschaften_nach_Name_und_ID()
-        Dim doc As SolidEdgeFramework.SolidEdgeDocument = Oeffnen(IO.Path.Combine(Kopie(), "Teil.par"))
+        Dim datei As String = IO.Path.Combine(Kopie(), "Teil.par")
+        IO.File.AppendAllText(datei, "Property: Custom | 2 | Bearbeiter" & vbLf)
+        Dim doc As SolidEdgeFramework.SolidEdgeDocument = Oeffnen(datei)
+        Assert.True(SEPropFunctions.fnPropEmpty(doc, "Custom", "Bearbeiter"))
+        Assert.True(SEPropFunctions.fnPropEmptyByID(doc, "Custom", 2))
         Assert.Equal("0", SEPropFunctions.fnPropRead(doc, "ExtendedSummaryInformation", "Status"))
         Assert.True(SEPropFunctions.fnPropEqualByID(doc, "ExtendedSummaryInformation", 7, "0"))
         Assert.False(SEPropFunctions.fnPropEmptyByID(doc, "ExtendedSummaryInformation", 7))

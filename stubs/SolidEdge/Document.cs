@@ -125,7 +125,7 @@ namespace SolidEdgeFramework
                             IsStructuralFrameItem = bool.Parse(Key("StructuralFrame", "False")), suppressed = bool.Parse(Key("Suppressed", "False"))
                         });
                         break;
-                    case "Property": doc.properties.Add(new[] { f[0], f[1], f[2], f.Length > 3 ? f[3] : "" }); break;
+                    case "Property": doc.properties.Add(new[] { f[0], f[1], f[2], f.Length > 3 ? f[3] : null }); break;
                     case "Global": doc.globals[int.Parse(f[0])] = f.Length > 1 ? f[1] : ""; break;
                     case "View":
                         doc.viewStyle = doc.viewStyles.Find(Key("ViewStyle", ""));

@@ -3,7 +3,8 @@
  * kept as "Property: set | id | name | value" records of the document file. They are reached
  * through an open document (SolidEdgeFramework.PropertySets) or straight on the file
  * (SolidEdgeFileProperties.PropertySets). A property that is not there raises DISP_E_BADINDEX
- * when read, as the real program does.
+ * when looked up by name or read by id, as the real program does; a record without its value
+ * field is a property with no value (Nothing).
  */
 using System;
 using System.Collections.Generic;
@@ -17,7 +18,7 @@ namespace SolidEdgeStandIn
     {
         internal static readonly string[] Sets = { "SummaryInformation", "DocumentSummaryInformation", "ExtendedSummaryInformation", "ProjectInformation", "MechanicalModeling", "Custom" };
 
-        static string[] Find(List<string[]> records, string set, int? id, string name) =>
+        internal static string[] Find(List<string[]> records, string set, int? id, string name) =>
             records.FirstOrDefault(r => r[0] == set && (id.HasValue ? r[1] == id.Value.ToString(CultureInfo.InvariantCulture) : r[2] == name));
 
         internal static string Read(List<string[]> records, string set, int? id, string name) => Find(records, set, id, name)?[3];
@@ -54,7 +55,13 @@ namespace SolidEdgeStandIn
         internal string set;
 
         public string Name => set;
-        public TProperty Item(object Index) => new TProperty { records = records, set = set, name = Convert.ToString(Index, CultureInfo.InvariantCulture) };
+        public TProperty Item(object Index)
+        {
+            var name = Convert.ToString(Index, CultureInfo.InvariantCulture);
+            if (PropertyRecords.Find(records, set, null, name) == null)
+                throw new COMException("No property " + name + " in " + set + ".", unchecked((int)0x8002000B));
+            return new TProperty { records = records, set = set, name = name };
+        }
         public TProperty PropertyByID(int PropertyID) => new TProperty { records = records, set = set, id = PropertyID };
 
         public TProperty Add(object Name, object Value)
@@ -74,9 +81,9 @@ namespace SolidEdgeStandIn
         {
             get
             {
-                var v = PropertyRecords.Read(records, set, id, name)
-                    ?? throw new COMException("No property " + (name ?? id.ToString()) + " in " + set + ".", unchecked((int)0x8002000B));
-                return v.Length == 0 ? string.Empty : v;
+                var v = (PropertyRecords.Find(records, set, id, name)
+                    ?? throw new COMException("No property " + (name ?? id.ToString()) + " in " + set + ".", unchecked((int)0x8002000B)))[3];
+                return v?.Length == 0 ? string.Empty : v;
             }
             set => PropertyRecords.Write(records, set, id, name, value);
         }
