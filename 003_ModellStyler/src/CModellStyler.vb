@@ -522,15 +522,16 @@ Public Class CModellStyler
                     viewsourcestyle.AddLight(r, g, b, h, v, idxNew)
                 End If
                 ' The imported copy is removed once its settings have been copied, so only the
-                ' standard-named style remains. This is skipped if any earlier step in this block
-                ' throws.
+                ' standard-named style remains. If any earlier step in this block throws, the Catch
+                ' below removes it.
                 tmpstyle.Delete()
 
 
             Catch ex As Exception
-                ' Any failure while copying or relighting ends the rest of this block. Properties
-                ' and lights already set keep their new values.
+                ' Any failure while copying or relighting ends the rest of this block and removes
+                ' the imported copy. Properties and lights already set keep their new values.
                 Dim bla As String = ex.Message
+                tmpstyle.Delete()
             End Try
         Catch ex As Exception
             viewsourcestyle = viewstyles.AddFromFile(_sourcefile.FullName, stylenamemodelldatei)

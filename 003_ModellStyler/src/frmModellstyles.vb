@@ -151,6 +151,7 @@ Public Class frmModellStyles
         ''' ----------------------------------------------------------------------------------------
 
         Dim stylefile As New System.IO.FileInfo(txtVorlage.Text)
+        Dim kopie As String = IO.Path.GetTempFileName()          ' Templatekopie, nach dem Lauf gelöscht
         Dim update As CModellStyler
         Dim ModellStylerSettings As CModellStylerSettings = New CModellStylerSettings
         Dim startTime As Date
@@ -162,178 +163,190 @@ Public Class frmModellStyles
         Me.Enabled = False
         sbCursorWait(True)
 
-        ' Datei als Templatekopie öffnen und an Klasse übergeben
-        stylefile = stylefile.CopyTo(IO.Path.GetTempFileName(), True)
-        ' BindToMoniker opens the copied file through the application registered for it, giving
-        ' the source document that every update reads from.
-        source = Marshal.BindToMoniker(stylefile.FullName)
+        Try
+            ' Datei als Templatekopie öffnen und an Klasse übergeben
+            stylefile = stylefile.CopyTo(kopie, True)
+            ' BindToMoniker opens the copied file through the application registered for it, giving
+            ' the source document that every update reads from.
+            source = Marshal.BindToMoniker(stylefile.FullName)
 
-        other = My.Settings.DimensionStyles Or My.Settings.LinearStyles Or _
-            My.Settings.HatchPatternStyles Or My.Settings.FillStyles
+            other = My.Settings.DimensionStyles Or My.Settings.LinearStyles Or _
+                My.Settings.HatchPatternStyles Or My.Settings.FillStyles
 
-        With ModellStylerSettings
-            .DimStylesUpdate = My.Settings.DimensionStyles
-            .DimStyleDelete = My.Settings.DimensionStylesDelete
-            .DimStyleSet = My.Settings.DimensionStyleSet
-            .FaceStylesUpdate = My.Settings.FaceStyles
-            .FaceStyleDelete = My.Settings.FaceStyleDelete
-            .FaceStyleSet = My.Settings.FaceStyleSet
-            .FillStylesUpdate = My.Settings.FillStyles
-            .FillStylesDelete = My.Settings.FillStyleDelete
-            .HatchPatternStylesUpdate = My.Settings.HatchPatternStyles
-            .HatchPatternStylesDelete = My.Settings.HatchPatternStyleDelete
-            .LinearStylesUpdate = My.Settings.LinearStyles
-            .LinearStylesDelete = My.Settings.LinearStyleDelete
-            .ViewStylesUpdate = My.Settings.ViewStyles
-            .ViewStyleDelete = My.Settings.ViewStyleDelete
-            .ViewStyleSet = My.Settings.ViewStyleSet
-            .ViewOrientationSet = My.Settings.OrientationSet
-            .ViewOrientation = My.Settings.Orientation
-            .UOMUpdate = My.Settings.UOM
-            .PPOnSave = My.Settings.PPOnSave
+            With ModellStylerSettings
+                .DimStylesUpdate = My.Settings.DimensionStyles
+                .DimStyleDelete = My.Settings.DimensionStylesDelete
+                .DimStyleSet = My.Settings.DimensionStyleSet
+                .FaceStylesUpdate = My.Settings.FaceStyles
+                .FaceStyleDelete = My.Settings.FaceStyleDelete
+                .FaceStyleSet = My.Settings.FaceStyleSet
+                .FillStylesUpdate = My.Settings.FillStyles
+                .FillStylesDelete = My.Settings.FillStyleDelete
+                .HatchPatternStylesUpdate = My.Settings.HatchPatternStyles
+                .HatchPatternStylesDelete = My.Settings.HatchPatternStyleDelete
+                .LinearStylesUpdate = My.Settings.LinearStyles
+                .LinearStylesDelete = My.Settings.LinearStyleDelete
+                .ViewStylesUpdate = My.Settings.ViewStyles
+                .ViewStyleDelete = My.Settings.ViewStyleDelete
+                .ViewStyleSet = My.Settings.ViewStyleSet
+                .ViewOrientationSet = My.Settings.OrientationSet
+                .ViewOrientation = My.Settings.Orientation
+                .UOMUpdate = My.Settings.UOM
+                .PPOnSave = My.Settings.PPOnSave
 
-            .StandardDimStyle = My.Settings.StandardDimStyle
-            .StandardViewStyle = My.Settings.StandardViewStyle
-            .KonstruktionsFaceStyle = My.Settings.KonstruktionFaceStyle
-            .GewindeFaceStyle = My.Settings.GewindeFaceStyle
-            .SchweißnahtFaceStyle = My.Settings.SchweißnahtFaceStyle
+                .StandardDimStyle = My.Settings.StandardDimStyle
+                .StandardViewStyle = My.Settings.StandardViewStyle
+                .KonstruktionsFaceStyle = My.Settings.KonstruktionFaceStyle
+                .GewindeFaceStyle = My.Settings.GewindeFaceStyle
+                .SchweißnahtFaceStyle = My.Settings.SchweißnahtFaceStyle
 
-            .HideRefPlanes = My.Settings.HideRefPlanes
-            .HideCoordinateSystems = My.Settings.HideCoordinateSystems
+                .HideRefPlanes = My.Settings.HideRefPlanes
+                .HideCoordinateSystems = My.Settings.HideCoordinateSystems
 
-        End With
-
-
-        ' The list is only visible when no usable active document was found at load, so its
-        ' visibility decides between the dropped-file batch and the active-document run.
-        If customListView.Visible = True Then
-            ' Ausführung bei gefüllter Dateiliste
-            startTime = DateTime.Now
-            ToolStripStatusLabel1.Text = My.Resources.Resources.Statusprocess
-            ToolStripProgressBar1.Minimum = 0
-            ToolStripProgressBar1.Maximum = customListView.Items.Count
-            ToolStripProgressBar1.Visible = True
-
-            For Each Lvitem As ListViewItem In customListView.Items
-                ' Zeilen der Dateiliste abarbeiten ###########################
-
-                Lvitem.Selected = True      ' Zeile markieren
-                Lvitem.EnsureVisible()      ' Ansicht verlagern
-
-                ' Index is 0-based, so the third of 10 files shows as 3 of 10.
-                ToolStripStatusLabel1.Text = String.Format(My.Resources.Resources.Statusprocessdetail, Lvitem.Index + 1, customListView.Items.Count)
+            End With
 
 
-                ' Each dropped file is opened, styled, saved and closed in turn, so only one batch
-                ' document is open at a time.
-                destination = objApp.Documents.Open(Lvitem.Text)        ' ZieldokumentÖffnen
-
-                BRINENO.Common.SEHelper.SEFileFunctions.fnFileWritable(destination, My.Settings.UnlockReadOnly)                          ' Dokument auf Schreibbarkeit prüfen
-                update = New CModellStyler(destination, source, ModellStylerSettings)       ' Styleübertragung
-                update.Update()
-                destination.Save()                                                          ' Dokument speichern
-                destination.Close()                                                         ' Dokument schließen
-
-                ' DoIdle lets the application finish pending work after each document, and
-                ' DoEvents repaints the list and progress bar.
-                objApp.DoIdle()
-                Lvitem.Selected = False
-                ToolStripProgressBar1.Increment(1)
-                System.Windows.Forms.Application.DoEvents()
-            Next
-            endTime = DateTime.Now
-        Else
-            ' Ausführung bei Rückfall auf aktives Dokument
-            startTime = DateTime.Now
-            destination = objApp.ActiveDocument
-
-            ' The active document is compared by its lower-cased full path with the one captured
-            ' at load. If the user switched documents in between, nothing is changed, the form is
-            ' re-enabled and the run stops.
-            If Not CStr(destination.FullName.ToLower) = CStr(objActiveDoc.FullName.ToLower) Then
-                MessageBox.Show(My.Resources.Resources.Activefilechanged, My.Resources.Resources.Attention, _
-                    MessageBoxButtons.OK, MessageBoxIcon.Information)
-                txtAktuelleDatei.Text = destination.FullName
-                Me.Enabled = True
-                sbCursorWait(False)
-                Exit Sub
-            End If
-
-            ToolStripStatusLabel1.Text = My.Resources.Resources.Statusactivefileprocess
-
-            BRINENO.Common.SEHelper.SEFileFunctions.fnFileWritable(destination, My.Settings.UnlockReadOnly)
-            update = New CModellStyler(destination, source, ModellStylerSettings)
-            update.Update()
-
-            ' Button.ToString returns the type name plus the caption, so this tells the two start
-            ' buttons apart only while their captions differ.
-            If sender.ToString = btnStartASM.ToString AndAlso (objActiveDoc.Type = DocumentTypeConstants.igAssemblyDocument Or objActiveDoc.Type = CType(10, DocumentTypeConstants)) Then
-
-                '' Activieren aller Baugruppenelemente und Unterbaugruppen ---------------------
-                ToolStripStatusLabel1.Text = My.Resources.Resources.Statusactivate
-                Dim baugr As AssemblyDocument = objActiveDoc
-                ' All components are activated before the walk so that each occurrence's document
-                ' can be reached below.
-                baugr.ActivateAll()
-
-                ' Weitere Flags bei Baugruppen
-                ModellStylerSettings.ViewStyleSet = False
-                ModellStylerSettings.HideCoordinateSystems = False
-                ModellStylerSettings.HideRefPlanes = False
-
-                ' BRINENO.Common.CASMWalker ausführen und Auflistung übergeben ----------------------
-                Dim asmwalk As New BRINENO.Common.CASMWalker(CType(objActiveDoc, AssemblyDocument))
-                asmwalk.SearchFrames = My.Settings.Frames
-                asmwalk.StandardPartsString = My.Settings.StandardPartsString
-                asmwalk.SearchStandardParts = My.Settings.StandardParts
-                asmwalk.SearchSubassemblys = My.Settings.SubAssemblies
-                asmwalk.MakeStatusAvailable = False
-                asmwalk.UnlockReadOnlyFiles = My.Settings.UnlockReadOnly
-                ToolStripStatusLabel1.Text = My.Resources.Resources.Statusfindoccurences
-                ' Each document appears once in this list, so a part used several times is only
-                ' styled once.
-                lstOccurences = asmwalk.UniqueOccList()
-                asmwalk = Nothing
-
-                ' ProgressBar vorbereiten
-                ToolStripProgressBar1.Minimum = 1
-                ToolStripProgressBar1.Maximum = lstOccurences.Count
-                ToolStripProgressBar1.Step = 1
-                ToolStripProgressBar1.Value = 1
+            ' The list is only visible when no usable active document was found at load, so its
+            ' visibility decides between the dropped-file batch and the active-document run.
+            If customListView.Visible = True Then
+                ' Ausführung bei gefüllter Dateiliste
+                startTime = DateTime.Now
+                ToolStripStatusLabel1.Text = My.Resources.Resources.Statusprocess
+                ToolStripProgressBar1.Minimum = 0
+                ToolStripProgressBar1.Maximum = customListView.Items.Count
                 ToolStripProgressBar1.Visible = True
 
+                For Each Lvitem As ListViewItem In customListView.Items
+                    ' Zeilen der Dateiliste abarbeiten ###########################
 
-                ' Baugruppenstruktur übertragen Dokument für Dokument
-                For Each item As Occurrence In lstOccurences
-                    ToolStripStatusLabel1.Text = String.Format(My.Resources.Resources.Statusprocessdetail, _
-                                                                    ToolStripProgressBar1.Value, lstOccurences.Count)
+                    Lvitem.Selected = True      ' Zeile markieren
+                    Lvitem.EnsureVisible()      ' Ansicht verlagern
+
+                    ' Index is 0-based, so the third of 10 files shows as 3 of 10.
+                    ToolStripStatusLabel1.Text = String.Format(My.Resources.Resources.Statusprocessdetail, Lvitem.Index + 1, customListView.Items.Count)
 
 
-                    update = New CModellStyler(item.OccurrenceDocument, source, ModellStylerSettings)
+                    ' Each dropped file is opened, styled, saved and closed in turn, so only one batch
+                    ' document is open at a time.
+                    destination = objApp.Documents.Open(Lvitem.Text)        ' ZieldokumentÖffnen
+
+                    BRINENO.Common.SEHelper.SEFileFunctions.fnFileWritable(destination, My.Settings.UnlockReadOnly)                          ' Dokument auf Schreibbarkeit prüfen
+                    update = New CModellStyler(destination, source, ModellStylerSettings)       ' Styleübertragung
                     update.Update()
+                    destination.Save()                                                          ' Dokument speichern
+                    destination.Close()                                                         ' Dokument schließen
 
-                    ToolStripProgressBar1.PerformStep()
+                    ' DoIdle lets the application finish pending work after each document, and
+                    ' DoEvents repaints the list and progress bar.
                     objApp.DoIdle()
+                    Lvitem.Selected = False
+                    ToolStripProgressBar1.Increment(1)
                     System.Windows.Forms.Application.DoEvents()
                 Next
-            End If
-            endTime = DateTime.Now
-        End If
+                endTime = DateTime.Now
+            Else
+                ' Ausführung bei Rückfall auf aktives Dokument
+                startTime = DateTime.Now
+                destination = objApp.ActiveDocument
 
-        ' The duration is taken from the tick difference. A run from 10:00:00 to 10:01:30.5 gives
-        ' 90.5 in TotalSeconds.
-        duration = New TimeSpan(endTime.Ticks - startTime.Ticks)
-        ToolStripStatusLabel1.Text = String.Format(My.Resources.Resources.Statusduration, duration.TotalSeconds)
-        ToolStripProgressBar1.Visible = False
-        sbCursorWait(False)
-        Me.Enabled = True
+                ' The active document is compared by its lower-cased full path with the one captured
+                ' at load. If the user switched documents in between, nothing is changed, the form is
+                ' re-enabled and the run stops.
+                If Not CStr(destination.FullName.ToLower) = CStr(objActiveDoc.FullName.ToLower) Then
+                    MessageBox.Show(My.Resources.Resources.Activefilechanged, My.Resources.Resources.Attention, _
+                        MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    txtAktuelleDatei.Text = destination.FullName
+                    Me.Enabled = True
+                    sbCursorWait(False)
+                    Exit Sub
+                End If
+
+                ToolStripStatusLabel1.Text = My.Resources.Resources.Statusactivefileprocess
+
+                BRINENO.Common.SEHelper.SEFileFunctions.fnFileWritable(destination, My.Settings.UnlockReadOnly)
+                update = New CModellStyler(destination, source, ModellStylerSettings)
+                update.Update()
+
+                ' Button.ToString returns the type name plus the caption, so this tells the two start
+                ' buttons apart only while their captions differ.
+                If sender.ToString = btnStartASM.ToString AndAlso (objActiveDoc.Type = DocumentTypeConstants.igAssemblyDocument Or objActiveDoc.Type = CType(10, DocumentTypeConstants)) Then
+
+                    '' Activieren aller Baugruppenelemente und Unterbaugruppen ---------------------
+                    ToolStripStatusLabel1.Text = My.Resources.Resources.Statusactivate
+                    Dim baugr As AssemblyDocument = objActiveDoc
+                    ' All components are activated before the walk so that each occurrence's document
+                    ' can be reached below.
+                    baugr.ActivateAll()
+
+                    ' Weitere Flags bei Baugruppen
+                    ModellStylerSettings.ViewStyleSet = False
+                    ModellStylerSettings.HideCoordinateSystems = False
+                    ModellStylerSettings.HideRefPlanes = False
+
+                    ' BRINENO.Common.CASMWalker ausführen und Auflistung übergeben ----------------------
+                    Dim asmwalk As New BRINENO.Common.CASMWalker(CType(objActiveDoc, AssemblyDocument))
+                    asmwalk.SearchFrames = My.Settings.Frames
+                    asmwalk.StandardPartsString = My.Settings.StandardPartsString
+                    asmwalk.SearchStandardParts = My.Settings.StandardParts
+                    asmwalk.SearchSubassemblys = My.Settings.SubAssemblies
+                    asmwalk.MakeStatusAvailable = False
+                    asmwalk.UnlockReadOnlyFiles = My.Settings.UnlockReadOnly
+                    ToolStripStatusLabel1.Text = My.Resources.Resources.Statusfindoccurences
+                    ' Each document appears once in this list, so a part used several times is only
+                    ' styled once.
+                    lstOccurences = asmwalk.UniqueOccList()
+                    asmwalk = Nothing
+
+                    ' ProgressBar vorbereiten
+                    ToolStripProgressBar1.Minimum = 1
+                    ' An empty list keeps Maximum at 1, so the start value 1 stays valid.
+                    ToolStripProgressBar1.Maximum = Math.Max(1, lstOccurences.Count)
+                    ToolStripProgressBar1.Step = 1
+                    ToolStripProgressBar1.Value = 1
+                    ToolStripProgressBar1.Visible = True
+
+
+                    ' Baugruppenstruktur übertragen Dokument für Dokument
+                    For Each item As Occurrence In lstOccurences
+                        ToolStripStatusLabel1.Text = String.Format(My.Resources.Resources.Statusprocessdetail, _
+                                                                        ToolStripProgressBar1.Value, lstOccurences.Count)
+
+
+                        update = New CModellStyler(item.OccurrenceDocument, source, ModellStylerSettings)
+                        update.Update()
+
+                        ToolStripProgressBar1.PerformStep()
+                        objApp.DoIdle()
+                        System.Windows.Forms.Application.DoEvents()
+                    Next
+                End If
+                endTime = DateTime.Now
+            End If
+
+            ' The duration is taken from the tick difference. A run from 10:00:00 to 10:01:30.5 gives
+            ' 90.5 in TotalSeconds.
+            duration = New TimeSpan(endTime.Ticks - startTime.Ticks)
+            ToolStripStatusLabel1.Text = String.Format(My.Resources.Resources.Statusduration, duration.TotalSeconds)
+            ToolStripProgressBar1.Visible = False
+        Finally
+            ' Die Templatekopie wird nach jedem Lauf geschlossen und gelöscht, und das Fenster wird
+            ' auch nach einem Fehler wieder freigegeben.
+            If Not (source Is Nothing) Then
+                source.Close()
+                source = Nothing
+            End If
+            IO.File.Delete(kopie)
+            sbCursorWait(False)
+            Me.Enabled = True
+        End Try
 
         ' Ausführung beenden  --------------------------------------------------------------------
         System.Media.SystemSounds.Beep.Play()
         stylefile = Nothing
         update = Nothing
-        ' The window pauses for 3 seconds so the elapsed time stays readable, then closes, so each
-        ' launch performs exactly one run.
+        ' The window is repainted and pauses for 3 seconds so the elapsed time stays readable, then
+        ' closes, so each launch performs exactly one run.
+        Me.Refresh()
         Threading.Thread.Sleep(3000)
         Me.Close()
     End Sub

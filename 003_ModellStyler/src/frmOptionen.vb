@@ -24,23 +24,30 @@ Public Class frmOptionen
         ' returns its document object.
         objAsm = Marshal.BindToMoniker(objFile.FullName)
 
-        For Each objVS In objAsm.ViewStyles
-            colVS.Add(objVS.StyleName)
-        Next
+        Try
+            For Each objVS In objAsm.ViewStyles
+                colVS.Add(objVS.StyleName)
+            Next
 
-        For Each objFS In objAsm.FaceStyles
-            colFS.Add(objFS.StyleName)
-        Next
+            For Each objFS In objAsm.FaceStyles
+                colFS.Add(objFS.StyleName)
+            Next
 
-        'Dreck wieder rauswerfen
-        If colFS.Contains("Sketch3DSegmentCnstStyle") Then
-            ' List.Remove drops only the first match.
-            colFS.Remove("Sketch3DSegmentCnstStyle")
-        End If
+            'Dreck wieder rauswerfen
+            If colFS.Contains("Sketch3DSegmentCnstStyle") Then
+                ' List.Remove drops only the first match.
+                colFS.Remove("Sketch3DSegmentCnstStyle")
+            End If
 
-        For Each objDS In objAsm.DimensionStyles
-            colDS.Add(objDS.Name)
-        Next
+            For Each objDS In objAsm.DimensionStyles
+                colDS.Add(objDS.Name)
+            Next
+        Finally
+            ' Die Vorlagenkopie wird geschlossen und gelöscht, sobald die Stile gelesen sind, auch
+            ' wenn das Lesen scheitert.
+            objAsm.Close()
+            objFile.Delete()
+        End Try
 
         colVS.Sort()
         colFS.Sort()

@@ -75,6 +75,16 @@ Public Class ModellStylerTests
         For Each ausgelassen In {"standard parts/Schraube.par", "Rahmen.par", "Schreibgeschuetzt.par"}
             Assert.DoesNotContain("BRINENO Blau", Flaechenstile(app.Documents.Open(IO.Path.Combine(ordner, ausgelassen))))
         Next
+
+        ' Eine Baugruppe nur aus Normteilen: die Liste der Komponenten ist leer.
+        Dim normteile As String = IO.Path.Combine(ordner, "Normteile.asm")
+        IO.File.WriteAllText(normteile, IO.File.ReadAllText(IO.Path.Combine(ordner, "Unterbaugruppe.asm")).Replace("Blech.psm", "standard parts/Schraube.par"))
+        asm = Aktiv(normteile)
+        Using frm As New frmModellStyles
+            frm.Show()
+            frm.btnStartASM.PerformClick()
+        End Using
+        Assert.Contains("BRINENO Blau", Flaechenstile(asm))
     End Sub
 
     <Fact>
@@ -88,6 +98,14 @@ Public Class ModellStylerTests
             frm.Show()
             Dim ziehen As New DragEventArgs(New DataObject(DataFormats.FileDrop, dateien), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.None)
             Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+            ' Eine fehlende Datei bricht den Lauf ab, das Fenster bleibt bedienbar.
+            Dim fehlt As New DragEventArgs(New DataObject(DataFormats.FileDrop, {IO.Path.Combine(ordner, "Fehlt.par")}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.None)
+            GetType(CustomListView).GetMethod("OnDragDrop", flags).Invoke(frm.customListView, {fehlt})
+            Assert.ThrowsAny(Of Exception)(Sub() frm.btnStartDatei.PerformClick())
+            Assert.True(frm.Enabled)
+            Assert.False(frm.UseWaitCursor)
+            frm.customListView.Items.Clear()
+
             GetType(Control).GetMethod("OnDragEnter", flags).Invoke(frm.customListView, {ziehen})
             Assert.Equal(DragDropEffects.Copy, ziehen.Effect)
             GetType(CustomListView).GetMethod("OnDragDrop", flags).Invoke(frm.customListView, {ziehen})
