@@ -23,16 +23,16 @@ namespace SolidEdgePart
     #pragma warning disable 1591
 
     /// <summary>
-    /// The interface is IUnknown-based (ComInterfaceType value 1), so every member maps to a vtable
+    /// The interface is IUnknown-based, so every member maps to a vtable
     /// slot by its position in this declaration, and so does each get or set accessor. Inserting,
     /// removing or reordering anything, even swapping a getter and setter, shifts later slots and
-    /// sends calls to the wrong native method. TypeLibType 16 is the hidden flag. No member is
+    /// sends calls to the wrong native method. No member is
     /// marked PreserveSig, so a failing HRESULT surfaces as an exception instead of a return code.
     /// </summary>
     [System.Runtime.InteropServices.ComImport()]
-    [System.Runtime.InteropServices.InterfaceType((short)(1))]
+    [System.Runtime.InteropServices.InterfaceType(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIUnknown)]
     [System.Runtime.InteropServices.Guid("CEFC09D1-9368-43B7-817E-AC094C15D670")]
-    [System.Runtime.InteropServices.TypeLibType((System.Int16)(16))]
+    [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     public interface _IMatchFlangeFaceAuto
     {
         /// <summary>
@@ -325,9 +325,9 @@ namespace SolidEdgePart
     /// `Item(index)` explicitly.
     /// </summary>
     [System.Runtime.InteropServices.ComImport()]
-    [System.Runtime.InteropServices.InterfaceType((short)(1))]
+    [System.Runtime.InteropServices.InterfaceType(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIUnknown)]
     [System.Runtime.InteropServices.Guid("7EE60EEB-67CE-4CB2-8C43-93ED1974216F")]
-    [System.Runtime.InteropServices.TypeLibType((System.Int16)(16))]
+    [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Reflection.DefaultMember("Item")]
     public interface _IMatchFlangeFacesAuto
     {
@@ -364,10 +364,9 @@ namespace SolidEdgePart
         /// The custom marshaler wraps the native enumerator as a .NET IEnumerator. Because C#
         /// foreach only needs a public GetEnumerator method, foreach works even though the
         /// interface does not inherit IEnumerable. Each element arrives as object and needs a cast.
-        /// TypeLibFunc 65 combines the restricted (1) and hidden (64) flags.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.TypeLibFunc((short)(65))]
+        [System.Runtime.InteropServices.TypeLibFunc(System.Runtime.InteropServices.TypeLibFuncFlags.FRestricted | System.Runtime.InteropServices.TypeLibFuncFlags.FHidden)]
         [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.CustomMarshaler, MarshalType = "System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
         System.Collections.IEnumerator GetEnumerator();
 
@@ -397,8 +396,8 @@ namespace SolidEdgePart
     /// </summary>
     [System.Runtime.InteropServices.ComImport()]
     [System.Runtime.InteropServices.Guid("23DDBA65-3576-4957-8D7E-24FA4ED544E2")]
-    [System.Runtime.InteropServices.TypeLibType((System.Int16)(16))]
-    [System.Runtime.InteropServices.InterfaceType((short)(1))]
+    [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
+    [System.Runtime.InteropServices.InterfaceType(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIUnknown)]
     public interface _IMeasureVariableAuto
     {
         /// <summary>
@@ -500,9 +499,9 @@ namespace SolidEdgePart
     /// first slot. All its settings are written and read as one fixed sixteen-value list.
     /// </summary>
     [System.Runtime.InteropServices.ComImport()]
-    [System.Runtime.InteropServices.InterfaceType((short)(1))]
+    [System.Runtime.InteropServices.InterfaceType(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIUnknown)]
     [System.Runtime.InteropServices.Guid("F1AB3498-DB3A-41CD-A92A-6CADC045786E")]
-    [System.Runtime.InteropServices.TypeLibType((System.Int16)(16))]
+    [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     public interface _IMeshControlAuto
     {
         /// <summary>
@@ -536,9 +535,9 @@ namespace SolidEdgePart
     /// EditMeshControl takes such a control back in to change it.
     /// </summary>
     [System.Runtime.InteropServices.ComImport()]
-    [System.Runtime.InteropServices.TypeLibType((System.Int16)(16))]
+    [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.Guid("DF7DA1B5-01F0-4715-856F-5A35C18882C0")]
-    [System.Runtime.InteropServices.InterfaceType((short)(1))]
+    [System.Runtime.InteropServices.InterfaceType(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIUnknown)]
     public interface _IMeshOwnerAuto
     {
         /// <summary>

@@ -20,7 +20,7 @@ namespace SolidEdgePart
     /// object by position and by these DispIds, so adding, removing or moving a member makes calls
     /// land on the wrong native entry.
     /// </summary>
-    [ComImport, TypeLibType((short) 16), Guid("E354BA92-B1C7-11D2-BD80-08003641AB02"), InterfaceType((short) 1)]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FHidden), Guid("E354BA92-B1C7-11D2-BD80-08003641AB02"), InterfaceType(ComInterfaceType.InterfaceIsIUnknown)]
     public interface _IDimpleAuto
     {
         [DispId(3)]

@@ -17,7 +17,7 @@ namespace SolidEdgePart
     /// DefaultMember lets late-bound and VB callers write dimples(i); C# sees no indexer here and
     /// must call Item explicitly.
     /// </summary>
-    [ComImport, TypeLibType((short) 16), InterfaceType((short) 1), Guid("E354BA93-B1C7-11D2-BD80-08003641AB02")]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FHidden), InterfaceType(ComInterfaceType.InterfaceIsIUnknown), Guid("E354BA93-B1C7-11D2-BD80-08003641AB02")]
     [DefaultMember("Item")]
     public interface _IDimplesAuto
     {
@@ -33,7 +33,7 @@ namespace SolidEdgePart
         /// not implement IEnumerable.
         /// </summary>
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
-        [MethodImpl(MethodImplOptions.InternalCall), TypeLibFunc((short) 0x41)]
+        [MethodImpl(MethodImplOptions.InternalCall), TypeLibFunc(TypeLibFuncFlags.FRestricted | TypeLibFuncFlags.FHidden)]
         IEnumerator GetEnumerator();
         /// <summary>
         /// Index travels as a VARIANT, so the compiler accepts any value; which kinds of key are

@@ -11,7 +11,7 @@ namespace SolidEdgePart
     using System.Runtime.CompilerServices;
     using System.Runtime.InteropServices;
 
-    [ComImport, TypeLibType((short) 16), Guid("EAFED810-A76E-11D3-A3F3-0004AC969A5D"), InterfaceType((short) 1)]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FHidden), Guid("EAFED810-A76E-11D3-A3F3-0004AC969A5D"), InterfaceType(ComInterfaceType.InterfaceIsIUnknown)]
     public interface _IDividedPartAuto
     {
         [DispId(3)]
