@@ -84,8 +84,7 @@ Public Class CFilename
     ''' <returns>Pfad als String</returns>
     ''' <remarks></remarks>
     Public Function ShortPath(ByVal MaxLength As Integer) As String
-        Dim longpart As String = _path
-        Dim pathparts As String() = longpart.Split("\")
+        Dim pathparts As String() = _path.Split("\")
         Dim strBuilder As New Text.StringBuilder(Path.Length)
         Dim returnstring As String
         Dim shortname As String
@@ -147,14 +146,14 @@ Public Class CFilename
     Private Sub ParseFullFileName(ByVal value As String)
 
         ' The path keeps its trailing "\".
-        Dim modelITparts As String() = value.Split("\")
-        Dim modelnone As String = modelITparts(modelITparts.Length() - 1)
+        Dim pathparts As String() = value.Split("\")
+        Dim namewithextension As String = pathparts(pathparts.Length() - 1)
 
         _path = value.Substring(0, value.LastIndexOf("\"c) + 1)
         ' Only the last dot separates the extension, so "C:\P\A1.02.03-B.dft" gives filename
         ' "A1.02.03-B" with its dots, as the CZN parsers need. A dot only in a folder name makes
         ' LastIndexOf return -1, and Substring throws.
-        _filename = modelnone.Substring(0, modelnone.LastIndexOf("."c))
+        _filename = namewithextension.Substring(0, namewithextension.LastIndexOf("."c))
         _extension = value.Substring(value.LastIndexOf("."c))
     End Sub
 

@@ -68,11 +68,11 @@ Public Class SEHelper
             Dim odoc As New SolidEdgeFileProperties.PropertySets
             Try
                 odoc.Open(oFilename)
-                Dim odocextiveprops As SolidEdgeFileProperties.Properties
+                Dim odocextendedprops As SolidEdgeFileProperties.Properties
                 Dim odocsummaryprops As SolidEdgeFileProperties.Properties
                 Dim oProp As SolidEdgeFileProperties.Property
-                odocextiveprops = odoc.Item("ExtendedSummaryInformation")
-                oProp = odocextiveprops.PropertyByID(7)
+                odocextendedprops = odoc.Item("ExtendedSummaryInformation")
+                oProp = odocextendedprops.PropertyByID(7)
                 oProp.Value = SolidEdgeConstants.DocumentStatus.igStatusAvailable
                 odoc.Save()
 
@@ -81,7 +81,7 @@ Public Class SEHelper
                 oProp.Value = SolidEdgeConstants.DocumentStatus.igStatusAvailable
                 odoc.Save()
                 Return True
-            Catch exx As Exception
+            Catch ex As Exception
                 Return False
             Finally
                 odoc.Close()
