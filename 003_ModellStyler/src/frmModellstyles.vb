@@ -70,7 +70,7 @@ Public Class frmModellStyles
         Select Case objActiveDoc.Type
             ' Assembly types enable the assembly start button. The part-like types below only
             ' allow styling the active file itself.
-            Case DocumentTypeConstants.igAssemblyDocument, CType(10, DocumentTypeConstants)
+            Case DocumentTypeConstants.igAssemblyDocument, DocumentTypeConstants.igSyncAssemblyDocument
                 ' Paths are shortened to 60 characters to fit the text box.
                 txtAktuelleDatei.Text = BRINENO.Common.Helper.fnPathShorten(BRINENO.Common.SEHelper.SEFileFunctions.TrueFilename(objActiveDoc), 60)
                 customListView.Visible = False
@@ -78,9 +78,9 @@ Public Class frmModellStyles
                 btnStartASM.Select()
                 ToolStripStatusLabel1.Text = My.Resources.Resources.Statusready
             Case DocumentTypeConstants.igPartDocument, _
-                CType(4, DocumentTypeConstants), _
-                CType(8, DocumentTypeConstants), _
-                CType(9, DocumentTypeConstants)
+                DocumentTypeConstants.igSheetMetalDocument, _
+                DocumentTypeConstants.igSyncPartDocument, _
+                DocumentTypeConstants.igSyncSheetMetalDocument
                 txtAktuelleDatei.Text = BRINENO.Common.Helper.fnPathShorten(objActiveDoc.FullName, 60)
                 customListView.Visible = False
                 btnStartASM.Enabled = False
@@ -252,7 +252,7 @@ Public Class frmModellStyles
                 ' The active document is compared by its lower-cased full path with the one captured
                 ' at load. If the user switched documents in between, nothing is changed, the form is
                 ' re-enabled and the run stops.
-                If Not CStr(destination.FullName.ToLower) = CStr(objActiveDoc.FullName.ToLower) Then
+                If Not destination.FullName.ToLower = objActiveDoc.FullName.ToLower Then
                     MessageBox.Show(My.Resources.Resources.Activefilechanged, My.Resources.Resources.Attention, _
                         MessageBoxButtons.OK, MessageBoxIcon.Information)
                     txtAktuelleDatei.Text = destination.FullName
@@ -269,7 +269,7 @@ Public Class frmModellStyles
 
                 ' Button.ToString returns the type name plus the caption, so this tells the two start
                 ' buttons apart only while their captions differ.
-                If sender.ToString = btnStartASM.ToString AndAlso (objActiveDoc.Type = DocumentTypeConstants.igAssemblyDocument Or objActiveDoc.Type = CType(10, DocumentTypeConstants)) Then
+                If sender.ToString = btnStartASM.ToString AndAlso (objActiveDoc.Type = DocumentTypeConstants.igAssemblyDocument Or objActiveDoc.Type = DocumentTypeConstants.igSyncAssemblyDocument) Then
 
                     '' Activieren aller Baugruppenelemente und Unterbaugruppen ---------------------
                     ToolStripStatusLabel1.Text = My.Resources.Resources.Statusactivate
