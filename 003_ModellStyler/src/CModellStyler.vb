@@ -34,7 +34,7 @@ Public Class CModellStyler
             Case SolidEdgeFramework.DocumentTypeConstants.igPartDocument, SolidEdgeFramework.DocumentTypeConstants.igAssemblyDocument, SolidEdgeFramework.DocumentTypeConstants.igSheetMetalDocument, _
                 SolidEdgeFramework.DocumentTypeConstants.igSyncPartDocument, _
                 SolidEdgeFramework.DocumentTypeConstants.igSyncSheetMetalDocument, SolidEdgeFramework.DocumentTypeConstants.igSyncAssemblyDocument
-                _destfile = CType(Destinationfile, SolidEdgeFramework.SolidEdgeDocument)
+                _destfile = Destinationfile
             Case Else
                 Throw New System.ArgumentException(My.Resources.Errordestinationfiletype, My.Resources.Errordestinationtitle)
         End Select
@@ -74,7 +74,7 @@ Public Class CModellStyler
             _destfile.Dirty = True
         Catch ex As COMException
             Select Case ex.ErrorCode
-                Case CInt(&H80004005)
+                Case &H80004005
                 Case Else
                     Throw ex
             End Select
@@ -199,10 +199,10 @@ Public Class CModellStyler
 
         source = CType(CType(_sourcefile, SolidEdgeAssembly.AssemblyDocument).FaceStyles, SolidEdgeFramework.FaceStyles)
 
-        ' Despite its name, this list holds the names to keep. Every face style whose name is not
-        ' in it is deleted. It collects the destination's own base styles plus all face style
-        ' names read from the source at construction.
-        Dim lststylestodelete As New List(Of String)
+        ' Every face style whose name is not in this list is deleted. It collects the
+        ' destination's own base styles plus all face style names read from the source at
+        ' construction.
+        Dim lststylestokeep As New List(Of String)
 
         Select Case _destfile.Type
             Case SolidEdgeFramework.DocumentTypeConstants.igAssemblyDocument, SolidEdgeFramework.DocumentTypeConstants.igSyncAssemblyDocument
@@ -213,18 +213,18 @@ Public Class CModellStyler
                     ' style is assigned to that slot, and then no name is added.
                     dest.GetBaseStyle(CType(1, SolidEdgeAssembly.AssemblyBaseStylesConstants), style)
                     If Not style Is Nothing Then
-                        lststylestodelete.Add(style.StyleName)
+                        lststylestokeep.Add(style.StyleName)
                     End If
                     dest.GetBaseStyle(CType(4, SolidEdgeAssembly.AssemblyBaseStylesConstants), style)
                     If Not style Is Nothing Then
-                        lststylestodelete.Add(style.StyleName)
+                        lststylestokeep.Add(style.StyleName)
                     End If
-                    lststylestodelete.AddRange(lstFaceStyles)
+                    lststylestokeep.AddRange(lstFaceStyles)
                     styles = CType(dest.FaceStyles, SolidEdgeFramework.FaceStyles)
                     ' Deletion is attempted for each face style not on the keep list. Styles that
                     ' cannot be deleted raise an error that is ignored, so they simply remain.
                     For Each style In styles
-                        If Not lststylestodelete.Contains(style.StyleName) Then
+                        If Not lststylestokeep.Contains(style.StyleName) Then
                             Try
                                 style.Delete()
                             Catch ex As Exception
@@ -257,21 +257,21 @@ Public Class CModellStyler
                 If _stylerSettings.FaceStyleDelete = True Then
                     dest.GetBaseStyle(SolidEdgePart.PartBaseStylesConstants.sePartBaseStyle, style)
                     If Not style Is Nothing Then
-                        lststylestodelete.Add(style.StyleName)
+                        lststylestokeep.Add(style.StyleName)
                     End If
                     dest.GetBaseStyle(SolidEdgePart.PartBaseStylesConstants.seConstructionBaseStyle, style)
                     If Not style Is Nothing Then
-                        lststylestodelete.Add(style.StyleName)
+                        lststylestokeep.Add(style.StyleName)
                     End If
                     dest.GetBaseStyle(SolidEdgePart.PartBaseStylesConstants.seThreadedCylindersBaseStyle, style)
                     If Not style Is Nothing Then
-                        lststylestodelete.Add(style.StyleName)
+                        lststylestokeep.Add(style.StyleName)
                     End If
 
-                    lststylestodelete.AddRange(lstFaceStyles)
+                    lststylestokeep.AddRange(lstFaceStyles)
                     styles = CType(dest.FaceStyles, SolidEdgeFramework.FaceStyles)
                     For Each style In styles
-                        If Not lststylestodelete.Contains(style.StyleName) Then
+                        If Not lststylestokeep.Contains(style.StyleName) Then
                             Try
                                 style.Delete()
                             Catch ex As Exception
@@ -303,21 +303,21 @@ Public Class CModellStyler
 
                     dest.GetBaseStyle(SolidEdgePart.PartBaseStylesConstants.sePartBaseStyle, style)
                     If Not style Is Nothing Then
-                        lststylestodelete.Add(style.StyleName)
+                        lststylestokeep.Add(style.StyleName)
                     End If
                     dest.GetBaseStyle(SolidEdgePart.PartBaseStylesConstants.seConstructionBaseStyle, style)
                     If Not style Is Nothing Then
-                        lststylestodelete.Add(style.StyleName)
+                        lststylestokeep.Add(style.StyleName)
                     End If
                     dest.GetBaseStyle(SolidEdgePart.PartBaseStylesConstants.seThreadedCylindersBaseStyle, style)
                     If Not style Is Nothing Then
-                        lststylestodelete.Add(style.StyleName)
+                        lststylestokeep.Add(style.StyleName)
                     End If
 
-                    lststylestodelete.AddRange(lstFaceStyles)
+                    lststylestokeep.AddRange(lstFaceStyles)
                     styles = CType(dest.FaceStyles, SolidEdgeFramework.FaceStyles)
                     For Each style In styles
-                        If Not lststylestodelete.Contains(style.StyleName) Then
+                        If Not lststylestokeep.Contains(style.StyleName) Then
                             Try
                                 style.Delete()
                             Catch ex As Exception
@@ -360,7 +360,7 @@ Public Class CModellStyler
     Private Sub UpdateViewStyles()
         Dim viewstyles As SolidEdgeFramework.ViewStyles = Nothing
         Dim tmpstyle As SolidEdgeFramework.ViewStyle = Nothing
-        Dim viewsourcestyle As SolidEdgeFramework.ViewStyle = Nothing
+        Dim viewdeststyle As SolidEdgeFramework.ViewStyle = Nothing
         Dim viewstyles_source As SolidEdgeFramework.ViewStyles = Nothing
         ' The configured name is both the style that survives deletion and the style whose
         ' settings are taken from the source.
@@ -428,38 +428,37 @@ Public Class CModellStyler
         Next
 
         Try
-            ' viewsourcestyle is the standard-named style already in the destination, while
+            ' viewdeststyle is the standard-named style already in the destination, while
             ' tmpstyle is a fresh import of the source's style with the same name. The block
             ' copies the source settings onto the existing style rather than replacing it. If the
             ' lookup or the import throws, the outer Catch imports the source style directly
             ' instead.
-            viewsourcestyle = viewstyles.Item(stylenamemodelldatei)
+            viewdeststyle = viewstyles.Item(stylenamemodelldatei)
             tmpstyle = viewstyles.AddFromFile(_sourcefile.FullName, stylenamemodelldatei)
 
             Try
-                viewsourcestyle.AmbientRed = tmpstyle.AmbientRed
-                viewsourcestyle.AmbientBlue = tmpstyle.AmbientBlue
-                viewsourcestyle.AmbientGreen = tmpstyle.AmbientGreen
-                viewsourcestyle.BackgroundImageFile = tmpstyle.BackgroundImageFile
-                viewsourcestyle.Perspective = tmpstyle.Perspective
-                viewsourcestyle.AntialiasLevel = tmpstyle.AntialiasLevel
-                viewsourcestyle.RenderMode = tmpstyle.RenderMode
-                viewsourcestyle.RenderModeType = tmpstyle.RenderModeType
-                viewsourcestyle.HiddenLineMode = tmpstyle.HiddenLineMode
-                viewsourcestyle.HiddenLines = tmpstyle.HiddenLines
-                viewsourcestyle.DimPercentage = tmpstyle.DimPercentage
-                viewsourcestyle.Textures = tmpstyle.Textures
-                viewsourcestyle.Silhouettes = tmpstyle.Silhouettes
-                viewsourcestyle.SilhouettesEnabled = tmpstyle.SilhouettesEnabled
-                viewsourcestyle.Reflections = tmpstyle.Reflections
-                viewsourcestyle.DropShadow = tmpstyle.DropShadow
-                viewsourcestyle.FloorReflection = tmpstyle.FloorReflection
-                viewsourcestyle.DepthFading = tmpstyle.DepthFading
-                viewsourcestyle.CastShadows = tmpstyle.CastShadows
-                Dim pi_val As Double = 3.141592653589793
-                ' singleate is π/4 = 0.785398 rad (45°). The lights below are placed at 3 and 7
+                viewdeststyle.AmbientRed = tmpstyle.AmbientRed
+                viewdeststyle.AmbientBlue = tmpstyle.AmbientBlue
+                viewdeststyle.AmbientGreen = tmpstyle.AmbientGreen
+                viewdeststyle.BackgroundImageFile = tmpstyle.BackgroundImageFile
+                viewdeststyle.Perspective = tmpstyle.Perspective
+                viewdeststyle.AntialiasLevel = tmpstyle.AntialiasLevel
+                viewdeststyle.RenderMode = tmpstyle.RenderMode
+                viewdeststyle.RenderModeType = tmpstyle.RenderModeType
+                viewdeststyle.HiddenLineMode = tmpstyle.HiddenLineMode
+                viewdeststyle.HiddenLines = tmpstyle.HiddenLines
+                viewdeststyle.DimPercentage = tmpstyle.DimPercentage
+                viewdeststyle.Textures = tmpstyle.Textures
+                viewdeststyle.Silhouettes = tmpstyle.Silhouettes
+                viewdeststyle.SilhouettesEnabled = tmpstyle.SilhouettesEnabled
+                viewdeststyle.Reflections = tmpstyle.Reflections
+                viewdeststyle.DropShadow = tmpstyle.DropShadow
+                viewdeststyle.FloorReflection = tmpstyle.FloorReflection
+                viewdeststyle.DepthFading = tmpstyle.DepthFading
+                viewdeststyle.CastShadows = tmpstyle.CastShadows
+                ' angle45 is π/4 = 0.785398 rad (45°). The lights below are placed at 3 and 7
                 ' times this, which is 135° and 315°.
-                Dim singleate As Double = pi_val / 4.0
+                Dim angle45 As Double = Math.PI / 4.0
                 Dim tolerance As Double = 0.0001
                 Dim l3 As Boolean = True
                 Dim l7 As Boolean = True
@@ -472,8 +471,8 @@ Public Class CModellStyler
                 ' Each light is read by index and its colour reset to black, so every light except
                 ' the two matched below ends up switched off. Only the horizontal angle h picks a
                 ' light; its old colour does not matter.
-                For idx = 0 To viewsourcestyle.NumLights - 1
-                    viewsourcestyle.GetLight(idx, r, g, b, h, v)
+                For idx = 0 To viewdeststyle.NumLights - 1
+                    viewdeststyle.GetLight(idx, r, g, b, h, v)
                     r = 0.0F
                     g = 0.0F
                     b = 0.0F
@@ -481,22 +480,22 @@ Public Class CModellStyler
                     ' 2.35619 rad. h is a Single, but its rounding error of about 1e-7 is well
                     ' inside that band. The matched light gets colour (0.53, 0.52, 0.60) and an
                     ' elevation of 20°.
-                    If (((h - 3 * singleate) < tolerance) And ((h - 3 * singleate) > -tolerance)) Then
+                    If (((h - 3 * angle45) < tolerance) And ((h - 3 * angle45) > -tolerance)) Then
                         r = 0.53F
                         g = 0.52F
                         b = 0.6F
                         ' 20° in radians is 20 * π / 180 = 0.349066. The 50° elevation below works
                         ' out to 0.872665 rad.
-                        v = CType(20 * pi_val / 180, Single)
+                        v = CType(20 * Math.PI / 180, Single)
                         l3 = False
-                    ElseIf (((h - 7 * singleate) < tolerance) And ((h - 7 * singleate) > -tolerance)) Then
+                    ElseIf (((h - 7 * angle45) < tolerance) And ((h - 7 * angle45) > -tolerance)) Then
                         r = 0.9F
                         g = 0.9F
                         b = 0.9F
-                        v = CType(50 * pi_val / 180, Single)
+                        v = CType(50 * Math.PI / 180, Single)
                         l7 = False
                     End If
-                    viewsourcestyle.SetLight(idx, r, g, b, h, v)
+                    viewdeststyle.SetLight(idx, r, g, b, h, v)
                 Next
 
                 Dim idxNew As Integer
@@ -504,22 +503,22 @@ Public Class CModellStyler
                 ' l3 and l7 stay True only if no light matched that angle, so the missing light is
                 ' added here. NumLights is read again for each check, so a style with 7 lights and
                 ' neither match gets the 135° light, reaches 8, and the 315° light is not added.
-                If (l3 = True) And (viewsourcestyle.NumLights < 8) Then
+                If (l3 = True) And (viewdeststyle.NumLights < 8) Then
                     r = 0.53F
                     g = 0.52F
                     b = 0.6F
-                    h = CType(3 * singleate, Single)
-                    v = CType(20 * pi_val / 180, Single)
-                    viewsourcestyle.AddLight(r, g, b, h, v, idxNew)
+                    h = CType(3 * angle45, Single)
+                    v = CType(20 * Math.PI / 180, Single)
+                    viewdeststyle.AddLight(r, g, b, h, v, idxNew)
                 End If
 
-                If (l7 = True) And (viewsourcestyle.NumLights < 8) Then
+                If (l7 = True) And (viewdeststyle.NumLights < 8) Then
                     r = 0.9F
                     g = 0.9F
                     b = 0.9F
-                    h = CType(7 * singleate, Single)
-                    v = CType(50 * pi_val / 180, Single)
-                    viewsourcestyle.AddLight(r, g, b, h, v, idxNew)
+                    h = CType(7 * angle45, Single)
+                    v = CType(50 * Math.PI / 180, Single)
+                    viewdeststyle.AddLight(r, g, b, h, v, idxNew)
                 End If
                 ' The imported copy is removed once its settings have been copied, so only the
                 ' standard-named style remains. If any earlier step in this block throws, the Catch
@@ -530,11 +529,10 @@ Public Class CModellStyler
             Catch ex As Exception
                 ' Any failure while copying or relighting ends the rest of this block and removes
                 ' the imported copy. Properties and lights already set keep their new values.
-                Dim bla As String = ex.Message
                 tmpstyle.Delete()
             End Try
         Catch ex As Exception
-            viewsourcestyle = viewstyles.AddFromFile(_sourcefile.FullName, stylenamemodelldatei)
+            viewdeststyle = viewstyles.AddFromFile(_sourcefile.FullName, stylenamemodelldatei)
         End Try
 
         If _stylerSettings.ViewStyleSet = True Then
@@ -546,9 +544,9 @@ Public Class CModellStyler
             Marshal.ReleaseComObject(tmpstyle)
             tmpstyle = Nothing
         End If
-        If Not viewsourcestyle Is Nothing Then
-            Marshal.ReleaseComObject(viewsourcestyle)
-            viewsourcestyle = Nothing
+        If Not viewdeststyle Is Nothing Then
+            Marshal.ReleaseComObject(viewdeststyle)
+            viewdeststyle = Nothing
         End If
         If Not viewstyles Is Nothing Then
             Marshal.ReleaseComObject(viewstyles)
@@ -635,7 +633,7 @@ Public Class CModellStyler
 
                     ' The source document object itself is passed here, whereas face styles are
                     ' imported through its file path.
-                    CType(_destfile, SolidEdgeAssembly.AssemblyDocument).ImportStyles2(SolidEdgeFramework.seStyleTypeConstants.seStyleTypeDimension, True, _sourcefile)
+                    dest.ImportStyles2(SolidEdgeFramework.seStyleTypeConstants.seStyleTypeDimension, True, _sourcefile)
 
                     ' The active dimension style is set on the document. The following parameters
                     ' are set on the application object, not on the document. Parameter 52 is set
@@ -680,13 +678,13 @@ Public Class CModellStyler
                     If _stylerSettings.HatchPatternStylesDelete = True Then
                         DeleteHatchpatternStyles()
                     End If
-                    CType(_destfile, SolidEdgeAssembly.AssemblyDocument).ImportStyles2(SolidEdgeFramework.seStyleTypeConstants.seStyleTypeHatchPattern, True, _sourcefile)
+                    dest.ImportStyles2(SolidEdgeFramework.seStyleTypeConstants.seStyleTypeHatchPattern, True, _sourcefile)
                 End If
                 If _stylerSettings.FillStylesUpdate = True Then
                     If _stylerSettings.FillStylesDelete = True Then
                         DeleteFillStyles()
                     End If
-                    CType(_destfile, SolidEdgeAssembly.AssemblyDocument).ImportStyles2(SolidEdgeFramework.seStyleTypeConstants.seStyleTypeFill, True, _sourcefile)
+                    dest.ImportStyles2(SolidEdgeFramework.seStyleTypeConstants.seStyleTypeFill, True, _sourcefile)
                 End If
 
                 If _stylerSettings.LinearStylesUpdate = True Then
@@ -694,7 +692,7 @@ Public Class CModellStyler
                         DeleteLinearStyles()
                     End If
 
-                    CType(_destfile, SolidEdgeAssembly.AssemblyDocument).ImportStyles2(SolidEdgeFramework.seStyleTypeConstants.seStyleTypeLinear, True, _sourcefile)
+                    dest.ImportStyles2(SolidEdgeFramework.seStyleTypeConstants.seStyleTypeLinear, True, _sourcefile)
 
                 End If
             Case SolidEdgeFramework.DocumentTypeConstants.igPartDocument, SolidEdgeFramework.DocumentTypeConstants.igSyncPartDocument
@@ -705,7 +703,7 @@ Public Class CModellStyler
                         DeleteDimensionStyles()
                     End If
                     'Detaildokument:  Import von Bemaßungsnormen
-                    CType(_destfile, SolidEdgePart.PartDocument).ImportStyles2(SolidEdgeFramework.seStyleTypeConstants.seStyleTypeDimension, True, _sourcefile)
+                    dest.ImportStyles2(SolidEdgeFramework.seStyleTypeConstants.seStyleTypeDimension, True, _sourcefile)
                     If _stylerSettings.DimStyleSet = True Then
                         'Detaildokument: Modellweites Konfigurieren der Bemaßungsnorm
                         dimstyles = dest.DimensionStyles
@@ -742,13 +740,13 @@ Public Class CModellStyler
                     If _stylerSettings.HatchPatternStylesDelete = True Then
                         DeleteHatchpatternStyles()
                     End If
-                    CType(_destfile, SolidEdgePart.PartDocument).ImportStyles2(SolidEdgeFramework.seStyleTypeConstants.seStyleTypeHatchPattern, True, _sourcefile)
+                    dest.ImportStyles2(SolidEdgeFramework.seStyleTypeConstants.seStyleTypeHatchPattern, True, _sourcefile)
                 End If
                 If _stylerSettings.FillStylesUpdate = True Then
                     If _stylerSettings.FillStylesDelete = True Then
                         DeleteFillStyles()
                     End If
-                    CType(_destfile, SolidEdgePart.PartDocument).ImportStyles2(SolidEdgeFramework.seStyleTypeConstants.seStyleTypeFill, True, _sourcefile)
+                    dest.ImportStyles2(SolidEdgeFramework.seStyleTypeConstants.seStyleTypeFill, True, _sourcefile)
                 End If
 
                 If _stylerSettings.LinearStylesUpdate = True Then
@@ -756,7 +754,7 @@ Public Class CModellStyler
                         DeleteLinearStyles()
                     End If
 
-                    CType(_destfile, SolidEdgePart.PartDocument).ImportStyles2(SolidEdgeFramework.seStyleTypeConstants.seStyleTypeLinear, True, _sourcefile)
+                    dest.ImportStyles2(SolidEdgeFramework.seStyleTypeConstants.seStyleTypeLinear, True, _sourcefile)
 
                 End If
             Case SolidEdgeFramework.DocumentTypeConstants.igSheetMetalDocument, SolidEdgeFramework.DocumentTypeConstants.igSyncSheetMetalDocument
@@ -767,10 +765,10 @@ Public Class CModellStyler
                         DeleteDimensionStyles()
                     End If
                     'Blechdokument:  Import aller Bemaßungsnormen
-                    CType(_destfile, SolidEdgePart.SheetMetalDocument).ImportStyles2(SolidEdgeFramework.seStyleTypeConstants.seStyleTypeDimension, True, _sourcefile)
+                    dest.ImportStyles2(SolidEdgeFramework.seStyleTypeConstants.seStyleTypeDimension, True, _sourcefile)
                     If _stylerSettings.DimStyleSet = True Then
                         'Blechdokument: Modellweites Konfigurieren der Bemaßungsnorm
-                        dimstyles = CType(dest, SolidEdgePart.SheetMetalDocument).DimensionStyles
+                        dimstyles = dest.DimensionStyles
                         dimstyles.Active = _stylerSettings.StandardDimStyle
                         _destfile.Application.SetGlobalParameter(CType(52, SolidEdgeFramework.ApplicationGlobalConstants), True)
                         _destfile.Application.SetGlobalParameter(CType(118, SolidEdgeFramework.ApplicationGlobalConstants), _stylerSettings.StandardDimStyle)
@@ -805,21 +803,21 @@ Public Class CModellStyler
                         DeleteHatchpatternStyles()
                     End If
 
-                    CType(_destfile, SolidEdgePart.SheetMetalDocument).ImportStyles2(SolidEdgeFramework.seStyleTypeConstants.seStyleTypeHatchPattern, True, _sourcefile)
+                    dest.ImportStyles2(SolidEdgeFramework.seStyleTypeConstants.seStyleTypeHatchPattern, True, _sourcefile)
 
                 End If
                 If _stylerSettings.FillStylesUpdate = True Then
                     If _stylerSettings.FillStylesDelete = True Then
                         DeleteFillStyles()
                     End If
-                    CType(_destfile, SolidEdgePart.SheetMetalDocument).ImportStyles2(SolidEdgeFramework.seStyleTypeConstants.seStyleTypeFill, True, _sourcefile)
+                    dest.ImportStyles2(SolidEdgeFramework.seStyleTypeConstants.seStyleTypeFill, True, _sourcefile)
                 End If
 
                 If _stylerSettings.LinearStylesUpdate = True Then
                     If _stylerSettings.LinearStylesDelete = True Then
                         DeleteLinearStyles()
                     End If
-                    CType(_destfile, SolidEdgePart.SheetMetalDocument).ImportStyles2(SolidEdgeFramework.seStyleTypeConstants.seStyleTypeLinear, True, _sourcefile)
+                    dest.ImportStyles2(SolidEdgeFramework.seStyleTypeConstants.seStyleTypeLinear, True, _sourcefile)
                 End If
 
         End Select
